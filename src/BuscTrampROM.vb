@@ -18,7 +18,7 @@ Public Class BuscTrampROM
     Dim coneccionPDA As String = Login.PDAConeccion
     Dim i As Integer
     Public tablaTrampas As New DataTable("tablaTrampas", "tablaTrampas")
-    Dim semana As String = ""
+    Public semana As String = ""
 
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click

@@ -10,7 +10,7 @@ Public Class BuscTrampROT
     Dim coneccionPDA As String = Login.PDAConeccion
     Dim i As Integer
     Public tablaTrampas As New DataTable("tablaTrampas", "tablaTrampas")
-    Dim semana As Integer
+    Public semana As Integer
 
     Public tramSel As String
     Public rutSel As String
@@ -247,6 +247,8 @@ Public Class BuscTrampROT
         ' each " - " and give back the 14-character trap code. Any change to that format must be
         ' matched here.
         tramSel = trampa.Substring(0, 3) + trampa.Substring(6, 2) + trampa.Substring(11, 2) + trampa.Substring(16, 2) + trampa.Substring(21, 3) + trampa.Substring(27, 2)
+        AnoSel = DateTime.Now.Year.ToString
+        semanaSel = semana
         rot.origen = "busqueda"
     End Sub
 

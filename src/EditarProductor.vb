@@ -2,10 +2,10 @@ Imports System.Data.SqlServerCe
 
 Public Class EditarProductor
 
-    Dim adapter As SqlCeDataAdapter
-    Dim connection As SqlCeConnection
-    Dim command As SqlCeCommand
-    Dim dtset As DataSet
+    Dim adapter As New SqlCeDataAdapter
+    Dim connection As New SqlCeConnection
+    Dim command As New SqlCeCommand
+    Dim dtset As New DataSet
     Dim i As Integer
     Dim depV(), proV(), disV() As String
     Dim eBool As Boolean
@@ -16,7 +16,7 @@ Public Class EditarProductor
     Dim cadenaCambios As String
 
     Dim PDAConeccion As String
-    Dim PDAConeccion2 As String
+    Dim PDAConeccion2 As String = Login.PDAConeccion2
 
     Private Sub TextBoxFecha_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxFecha.KeyPress
         ' Control characters pass, so Backspace still works while everything except digits is
@@ -82,6 +82,8 @@ Public Class EditarProductor
         PanelPn.Left = 9
         PanelPn.Visible = True
         ' Each panel is scaled by resolucion, and its children by resolucion2.
+        resolucion = New SizeF(CurrentAutoScaleDimensions.Width / 96, CurrentAutoScaleDimensions.Height / 96)
+        resolucion2 = resolucion
         PanelPn.Scale(resolucion)
         For iControles = 0 To PanelPn.Controls.Count - 1
             PanelPn.Controls.Item(iControles).Scale(resolucion2)

@@ -13,8 +13,8 @@ Public Class Productores
     ''' This is a class-level field used as the loop counter in Buscar.
     ''' </summary>
     Dim i As Integer
-    Public PDAConeccion As String
-    Public PDAConeccion2 As String
+    Public PDAConeccion As String = Login.PDAConeccion
+    Public PDAConeccion2 As String = Login.PDAConeccion2
     Dim resolucion As SizeF
     Public origen As String
 
@@ -33,6 +33,7 @@ Public Class Productores
         TextBoxDni.MaxLength = 8
         TextBoxRuc.MaxLength = 11
         TextBoxCodigo.MaxLength = 10
+        resolucion = New SizeF(CurrentAutoScaleDimensions.Width / 96, CurrentAutoScaleDimensions.Height / 96)
 
         ' This starts all three match toggles in prefix mode. Buscar and the click handlers
         ' compare against these same PictureBox4 and PictureBox5 image objects, so any other image
