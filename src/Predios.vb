@@ -18,7 +18,8 @@ Public Class Predios
 
     ''' <summary>Fills BaseCultivos with the selected plot and its crops for the Login sede.</summary>
     Public Sub irCultivos()
-        If DataGrid1.CurrentRowIndex = -1 Then
+        ' An empty list keeps row 0 current, the row where a new one would go.
+        If DataGrid1.CurrentRowIndex = -1 OrElse DataGrid1.CurrentRowIndex >= CType(DataGrid1.DataSource, DataTable).Rows.Count Then
             MessageBox.Show("Seleccione un Predio")
             Exit Sub
         End If

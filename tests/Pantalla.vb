@@ -69,6 +69,25 @@ Friend Module Pantalla
         F.Login.MenuItem1.PerformClick()
     End Sub
 
+    ''' <summary>A click on a control that has no PerformClick, such as a PictureBox.</summary>
+    Public Sub Clic(ByVal control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>A click on a button that the form keeps private.</summary>
+    Public Sub Pulsar(ByVal pantalla As Form, ByVal boton As String)
+        CType(pantalla.Controls.Find(boton, True)(0), Button).PerformClick()
+    End Sub
+
+    ''' <summary>The values of one column of the table a grid shows.</summary>
+    Public Function Columna(ByVal grid As DataGrid, Optional ByVal indice As Integer = 0) As List(Of String)
+        Dim valores As New List(Of String)
+        For Each fila As DataRow In CType(grid.DataSource, DataTable).Rows
+            valores.Add(fila(indice).ToString)
+        Next
+        Return valores
+    End Function
+
     ''' <summary>Reads the sample database mosca.sdf (or mosca2.sdf) through the program's own query.</summary>
     Public Function Leer(ByVal sql As String, Optional ByVal segunda As Boolean = False) As DataTable
         Return Mosca_F.Consultas.Tabla(If(segunda, F.Login.PDAConeccion2, F.Login.PDAConeccion), sql)
