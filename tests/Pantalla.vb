@@ -74,6 +74,10 @@ Friend Module Pantalla
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, New Object() {EventArgs.Empty})
     End Sub
 
+    Public Sub DobleClic(ByVal control As Control)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, New Object() {EventArgs.Empty})
+    End Sub
+
     ''' <summary>A click on a button that the form keeps private.</summary>
     Public Sub Pulsar(ByVal pantalla As Form, ByVal boton As String)
         CType(pantalla.Controls.Find(boton, True)(0), Button).PerformClick()
