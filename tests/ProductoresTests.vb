@@ -100,6 +100,9 @@ Public Class ProductoresTests
                    F.EditarProductor.TextBoxRuc.Text = "2099"
                    F.EditarProductor.MenuItem1.PerformClick()
                    Assert.StartsWith("* El RUC debe tener 11 digitos.", Mensajes(2))
+                   F.EditarProductor.TextBoxRuc.Text = "20123456789"
+                   F.EditarProductor.MenuItem1.PerformClick()
+                   Assert.Equal("El DNI/RUC ya se encuentra registrado...", Mensajes(3))
                    Assert.Equal(4, Leer("SELECT COUNT(*) FROM PATRON_PRODUCTORES", True).Rows(0)(0))
                    Assert.True(F.EditarProductor.Visible)
                End Sub)
