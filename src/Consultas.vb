@@ -40,6 +40,18 @@ Module Consultas
         End Try
     End Function
 
+    ''' <summary>Saves a new record with the insert, an edited one with the update; a failure is
+    ''' shown and gives False.</summary>
+    Function Grabar(ByVal conexion As String, ByVal nuevo As Boolean, ByVal insertar As String, ByVal actualizar As String, ByVal valores As List(Of SqlCeParameter)) As Boolean
+        Try
+            Ejecutar(conexion, If(nuevo, insertar, actualizar), valores.ToArray())
+            Return True
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString)
+            Return False
+        End Try
+    End Function
+
     ''' <summary>Fills a combo in the form BuscarTrampas uses: name, padding, code (columns 1 and 0).</summary>
     Sub LlenarCombo(ByVal combo As ComboBox, ByVal tabla As DataTable)
         combo.Items.Clear()

@@ -40,26 +40,17 @@ Public Class Pred_Culti
             MessageBox.Show(mensaje)
             Exit Sub
         End If
-        Try
-            If nuevo Then
-                ' The item number follows the highest one of the plot.
-                Dim ultimo As DataTable = Tabla(coneccionPDA, "SELECT MAX(ITEM_PRED_MOS) FROM DETALLE_PREDIO WHERE CODI_SEDE_SED = @sede AND CODI_PROD_MOS = @prod AND CODI_PRED_MOS = @pred", Claves(False))
-                itemf.Text = (Val(ultimo.Rows(0)(0).ToString) + 1).ToString
-            End If
-            Dim valores As New List(Of SqlCeParameter)(Claves(True))
-            valores.Add(New SqlCeParameter("@cultivo", CodigoDe(CbxCultivo)))
-            valores.Add(New SqlCeParameter("@area", CDbl(TxbArea.Text)))
-            If nuevo Then
-                Ejecutar(coneccionPDA, "INSERT INTO DETALLE_PREDIO(CODI_SEDE_SED, CODI_PROD_MOS, CODI_PRED_MOS, ITEM_PRED_MOS, CODI_CULT_CUL, AREA_CULT_MOS, PDA) " & _
-                    "VALUES(@sede, @prod, @pred, @item, @cultivo, @area, '1')", valores.ToArray())
-            Else
-                Ejecutar(coneccionPDA, "UPDATE DETALLE_PREDIO SET CODI_CULT_CUL = @cultivo, AREA_CULT_MOS = @area WHERE CODI_SEDE_SED = @sede AND CODI_PROD_MOS = @prod AND CODI_PRED_MOS = @pred AND ITEM_PRED_MOS = @item", valores.ToArray())
-            End If
-        Catch ex As Exception
-            MessageBox.Show(ex.ToString)
-            Exit Sub
-        End Try
-        Salir()
+        If nuevo Then
+            ' The item number follows the highest one of the plot.
+            Dim ultimo As DataTable = Tabla(coneccionPDA, "SELECT MAX(ITEM_PRED_MOS) FROM DETALLE_PREDIO WHERE CODI_SEDE_SED = @sede AND CODI_PROD_MOS = @prod AND CODI_PRED_MOS = @pred", Claves(False))
+            itemf.Text = (Val(ultimo.Rows(0)(0).ToString) + 1).ToString
+        End If
+        Dim valores As New List(Of SqlCeParameter)(Claves(True))
+        valores.Add(New SqlCeParameter("@cultivo", CodigoDe(CbxCultivo)))
+        valores.Add(New SqlCeParameter("@area", CDbl(TxbArea.Text)))
+        If Grabar(coneccionPDA, nuevo, "INSERT INTO DETALLE_PREDIO(CODI_SEDE_SED, CODI_PROD_MOS, CODI_PRED_MOS, ITEM_PRED_MOS, CODI_CULT_CUL, AREA_CULT_MOS, PDA) " & _
+                "VALUES(@sede, @prod, @pred, @item, @cultivo, @area, '1')", _
+                "UPDATE DETALLE_PREDIO SET CODI_CULT_CUL = @cultivo, AREA_CULT_MOS = @area WHERE CODI_SEDE_SED = @sede AND CODI_PROD_MOS = @prod AND CODI_PRED_MOS = @pred AND ITEM_PRED_MOS = @item", valores) Then Salir()
     End Sub
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click

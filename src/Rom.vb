@@ -63,23 +63,14 @@ Public Class Rom
             MessageBox.Show(mensaje)
             Exit Sub
         End If
-        Try
-            Dim valores As New List(Of SqlCeParameter)(Claves(True))
-            valores.Add(New SqlCeParameter("@hospedero", CodigoDe(CbxHospedero)))
-            valores.Add(New SqlCeParameter("@frutos", Val(TxbFrutos.Text)))
-            valores.Add(New SqlCeParameter("@fecha", DateTime.Now))
-            If nuevo Then
-                Ejecutar(coneccionPDA, "INSERT INTO REGISTRO_OFICIAL_MUESTREO(CODI_RUTA_TRA, ANNO_REGI_REG, NUME_SEMA_REG, CODI_TRAM_TRA, CORR_MUES_REG, CODI_HOSP_HOS, NUME_FRUT_REG, FECH_REGI_REG) " & _
-                    "VALUES(@ruta, @anno, @semana, @trampa, @cor, @hospedero, @frutos, @fecha)", valores.ToArray())
-            Else
-                Ejecutar(coneccionPDA, "UPDATE REGISTRO_OFICIAL_MUESTREO SET CODI_HOSP_HOS = @hospedero, NUME_FRUT_REG = @frutos, FECH_REGI_REG = @fecha " & _
-                    "WHERE CODI_RUTA_TRA = @ruta AND ANNO_REGI_REG = @anno AND NUME_SEMA_REG = @semana AND CODI_TRAM_TRA = @trampa AND CORR_MUES_REG = @cor", valores.ToArray())
-            End If
-        Catch ex As Exception
-            MessageBox.Show(ex.ToString)
-            Exit Sub
-        End Try
-        Salir()
+        Dim valores As New List(Of SqlCeParameter)(Claves(True))
+        valores.Add(New SqlCeParameter("@hospedero", CodigoDe(CbxHospedero)))
+        valores.Add(New SqlCeParameter("@frutos", Val(TxbFrutos.Text)))
+        valores.Add(New SqlCeParameter("@fecha", DateTime.Now))
+        If Grabar(coneccionPDA, nuevo, "INSERT INTO REGISTRO_OFICIAL_MUESTREO(CODI_RUTA_TRA, ANNO_REGI_REG, NUME_SEMA_REG, CODI_TRAM_TRA, CORR_MUES_REG, CODI_HOSP_HOS, NUME_FRUT_REG, FECH_REGI_REG) " & _
+                "VALUES(@ruta, @anno, @semana, @trampa, @cor, @hospedero, @frutos, @fecha)", _
+                "UPDATE REGISTRO_OFICIAL_MUESTREO SET CODI_HOSP_HOS = @hospedero, NUME_FRUT_REG = @frutos, FECH_REGI_REG = @fecha " & _
+                "WHERE CODI_RUTA_TRA = @ruta AND ANNO_REGI_REG = @anno AND NUME_SEMA_REG = @semana AND CODI_TRAM_TRA = @trampa AND CORR_MUES_REG = @cor", valores) Then Salir()
     End Sub
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click

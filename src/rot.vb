@@ -53,23 +53,14 @@ Public Class rot
             MessageBox.Show(mensaje)
             Exit Sub
         End If
-        Try
-            Dim valores As New List(Of SqlCeParameter)(Claves())
-            valores.Add(New SqlCeParameter("@estado", CodigoDe(CbxEstado)))
-            valores.Add(New SqlCeParameter("@capturas", Val(TxbCapturas.Text)))
-            valores.Add(New SqlCeParameter("@fecha", DateTime.Now))
-            If nuevo Then
-                Ejecutar(coneccionPDA, "INSERT INTO REGISTRO_OFICIAL_TRAMPEO(CODI_RUTA_TRA, ANNO_REGI_REG, NUME_SEMA_REG, CODI_TRAM_TRA, CODI_ESTA_TRA, NUME_CAPT_REG, FECH_REGI_REG) " & _
-                    "VALUES(@ruta, @anno, @semana, @trampa, @estado, @capturas, @fecha)", valores.ToArray())
-            Else
-                Ejecutar(coneccionPDA, "UPDATE REGISTRO_OFICIAL_TRAMPEO SET CODI_ESTA_TRA = @estado, NUME_CAPT_REG = @capturas, FECH_REGI_REG = @fecha " & _
-                    "WHERE CODI_RUTA_TRA = @ruta AND ANNO_REGI_REG = @anno AND NUME_SEMA_REG = @semana AND CODI_TRAM_TRA = @trampa", valores.ToArray())
-            End If
-        Catch ex As Exception
-            MessageBox.Show(ex.ToString)
-            Exit Sub
-        End Try
-        Salir()
+        Dim valores As New List(Of SqlCeParameter)(Claves())
+        valores.Add(New SqlCeParameter("@estado", CodigoDe(CbxEstado)))
+        valores.Add(New SqlCeParameter("@capturas", Val(TxbCapturas.Text)))
+        valores.Add(New SqlCeParameter("@fecha", DateTime.Now))
+        If Grabar(coneccionPDA, nuevo, "INSERT INTO REGISTRO_OFICIAL_TRAMPEO(CODI_RUTA_TRA, ANNO_REGI_REG, NUME_SEMA_REG, CODI_TRAM_TRA, CODI_ESTA_TRA, NUME_CAPT_REG, FECH_REGI_REG) " & _
+                "VALUES(@ruta, @anno, @semana, @trampa, @estado, @capturas, @fecha)", _
+                "UPDATE REGISTRO_OFICIAL_TRAMPEO SET CODI_ESTA_TRA = @estado, NUME_CAPT_REG = @capturas, FECH_REGI_REG = @fecha " & _
+                "WHERE CODI_RUTA_TRA = @ruta AND ANNO_REGI_REG = @anno AND NUME_SEMA_REG = @semana AND CODI_TRAM_TRA = @trampa", valores) Then Salir()
     End Sub
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
