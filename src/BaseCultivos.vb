@@ -30,7 +30,7 @@ Public Class BaseCultivos
         Pred_Culti.codproductor.Text = CODPROD.Text
 
         ' With no selected row the item is sent as "0".
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(DataGrid1) = -1 Then
             Pred_Culti.itemf.Text = "0"
         Else
             ' Column 0 holds the item number, the same key the delete uses.
@@ -47,7 +47,7 @@ Public Class BaseCultivos
 
     Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(DataGrid1) = -1 Then
             MessageBox.Show("Seleccionar un Cultivo")
         Else
             editarCultivo()
@@ -62,7 +62,7 @@ Public Class BaseCultivos
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(DataGrid1) = -1 Then
             MessageBox.Show("Seleccione un Cultivo")
             Return
         End If

@@ -20,7 +20,9 @@ Public Class BuscRutROT
     Public Sub limpiar()
         CbxSede.Items.Clear()
         CbxZonaPro.Items.Clear()
+        CbxZonaPro.Text = ""
         CbxSector.Items.Clear()
+        CbxSector.Text = ""
         tablaRutas.Clear()
     End Sub
 
@@ -56,7 +58,7 @@ Public Class BuscRutROT
     End Sub
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(DataGrid1) = -1 Then
             MessageBox.Show("Seleccione una Ruta")
             Exit Sub
         End If

@@ -24,7 +24,7 @@ Public Class BuscTrampROM
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
 
 
-        If DataGrid1.CurrentRowIndex <> -1 Then
+        If FilaActual(DataGrid1) <> -1 Then
             ' This passes the displayed code, with its " - " separators, and not the compact code.
             trampa = tablaTrampas.Rows(Me.DataGrid1.CurrentRowIndex).Item(0).ToString
             Rom.TabControl1.SelectedIndex = 0

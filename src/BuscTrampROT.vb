@@ -123,7 +123,7 @@ Public Class BuscTrampROT
     End Sub
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         ' CurrentRowIndex is -1 when the grid has no current row.
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(DataGrid1) = -1 Then
             MessageBox.Show("Seleccione una trampa")
             Exit Sub
         End If
@@ -163,7 +163,7 @@ Public Class BuscTrampROT
     End Sub
 
     Private Sub BtnROM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnROM.Click
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(DataGrid1) = -1 Then
             Exit Sub
         End If
 

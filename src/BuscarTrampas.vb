@@ -322,7 +322,7 @@ Public Class BuscarTrampas
 
     Private Sub BtnEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEditar.Click
         Try
-            If DataGrid1.CurrentRowIndex = -1 Then
+            If FilaActual(DataGrid1) = -1 Then
                 MessageBox.Show("Seleccionar una Trampa")
                 Exit Sub
             End If
@@ -354,7 +354,7 @@ Public Class BuscarTrampas
 
 
     Private Sub BtnBorrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBorrar.Click
-        If Me.DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(Me.DataGrid1) = -1 Then
             MessageBox.Show("Seleccione una Trampa")
             Exit Sub
         End If

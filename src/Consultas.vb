@@ -55,6 +55,7 @@ Module Consultas
     ''' <summary>Fills a combo in the form BuscarTrampas uses: name, padding, code (columns 1 and 0).</summary>
     Sub LlenarCombo(ByVal combo As ComboBox, ByVal tabla As DataTable)
         combo.Items.Clear()
+        combo.Text = ""
         For Each fila As DataRow In tabla.Rows
             combo.Items.Add(fila(1).ToString.Trim & "                                               " & fila(0).ToString.Trim)
         Next
@@ -81,6 +82,12 @@ Module Consultas
             inicio += largo
         Next
         Return String.Join(" - ", partes.ToArray())
+    End Function
+
+    ''' <summary>The grid's current row, -1 when its bound list is empty (Mono keeps row 0 current there).</summary>
+    Function FilaActual(ByVal grid As DataGrid) As Integer
+        If grid.DataSource IsNot Nothing AndAlso grid.BindingContext(grid.DataSource, grid.DataMember).Count = 0 Then Return -1
+        Return grid.CurrentRowIndex
     End Function
 
     ''' <summary>Only digits and control keys such as backspace.</summary>

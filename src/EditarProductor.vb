@@ -10,8 +10,8 @@ Public Class EditarProductor
     Dim depV(), proV(), disV() As String
     Dim eBool As Boolean
     Dim iControles As Integer
-    Dim resolucion As SizeF
-    Dim resolucion2 As SizeF
+    Dim resolucion As New SizeF(1, 1)
+    Dim resolucion2 As New SizeF(1, 1)
     Dim resolucion1_1 As SizeF
     Dim cadenaCambios As String
 

@@ -59,9 +59,9 @@ Partial Class Instalacion_Trampa
         '
         Me.LblCodigo.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
         Me.LblCodigo.ForeColor = System.Drawing.Color.Navy
-        Me.LblCodigo.Location = New System.Drawing.Point(80, 6)
+        Me.LblCodigo.Location = New System.Drawing.Point(52, 6)
         Me.LblCodigo.Name = "LblCodigo"
-        Me.LblCodigo.Size = New System.Drawing.Size(150, 15)
+        Me.LblCodigo.Size = New System.Drawing.Size(186, 15)
         Me.LblCodigo.Text = ""
         '
         'TabControl1

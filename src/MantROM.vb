@@ -34,7 +34,7 @@ Public Class MantROM
     Private Sub BtnEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEditar.Click
 
         ' CurrentRowIndex is -1 when the grid has no current row.
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(DataGrid1) = -1 Then
             MessageBox.Show("Seleccionar un ROM")
         Else
             Rom.Text = "Editar ROM"

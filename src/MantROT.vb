@@ -79,7 +79,7 @@ Public Class MantROT
 
     Private Sub BtnEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEditar.Click
         ' -1 means the grid has no current row.
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(DataGrid1) = -1 Then
             MessageBox.Show("Seleccionar un ROT")
             Return
         End If

@@ -18,8 +18,7 @@ Public Class Predios
 
     ''' <summary>Fills BaseCultivos with the selected plot and its crops for the Login sede.</summary>
     Public Sub irCultivos()
-        ' An empty list keeps row 0 current, the row where a new one would go.
-        If DataGrid1.CurrentRowIndex = -1 OrElse DataGrid1.CurrentRowIndex >= CType(DataGrid1.DataSource, DataTable).Rows.Count Then
+        If FilaActual(DataGrid1) = -1 Then
             MessageBox.Show("Seleccione un Predio")
             Exit Sub
         End If

@@ -168,7 +168,7 @@ Public Class Productores
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' CurrentRowIndex is -1 when the grid has no current row. Both IrPredios and eProductor
         ' read that row.
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(DataGrid1) = -1 Then
             MessageBox.Show("Seleccione un Productor")
             Exit Sub
         End If
@@ -579,7 +579,7 @@ Public Class Productores
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(DataGrid1) = -1 Then
             MessageBox.Show("Seleccione un Productor")
             Exit Sub
         End If
@@ -657,7 +657,7 @@ Public Class Productores
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(DataGrid1) = -1 Then
             MessageBox.Show("Seleccione un Productor")
             Exit Sub
         End If

@@ -14,7 +14,7 @@ Public Class RotVehiculos
 
         Dim Value As Integer
         ' CurrentRowIndex is -1 when no row is current, as with an empty list.
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(DataGrid1) = -1 Then
             MessageBox.Show("Selecciones un Vehiculo")
         Else
 

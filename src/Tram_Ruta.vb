@@ -84,7 +84,7 @@ Public Class Tram_Ruta
 
     Public Sub enviarRuta()
         ' CurrentRowIndex is -1 when the grid has no rows.
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If FilaActual(DataGrid1) = -1 Then
             MessageBox.Show("Crear una Ruta")
             Exit Sub
         End If

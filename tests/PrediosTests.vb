@@ -2,7 +2,7 @@
 Public Class PrediosTests
 
     ''' <summary>Registro de Productores, producer 10001, Predios.</summary>
-    Private Shared Sub AbrirPredios(Optional ByVal codigo As String = "10001")
+    Friend Shared Sub AbrirPredios(Optional ByVal codigo As String = "10001")
         Ingresar("Registro de Productores")
         F.Productores.CheckBoxNuevos.Checked = False
         F.Productores.TextBoxCodigo.Focus()
@@ -69,6 +69,24 @@ Public Class PrediosTests
                    Assert.Equal({"MANGO", "PALTA", "UVA"}, Cultivos())
                    Dim fila As DataRow = Leer("SELECT ITEM_PRED_MOS, CODI_CULT_CUL, AREA_CULT_MOS, PDA, CODI_SEDE_SED FROM DETALLE_PREDIO WHERE CODI_CULT_CUL = '03'").Rows(0)
                    Assert.Equal({"3", "03", "0.75", "1", "001"}, {fila(0).ToString, fila(1), CDbl(fila(2)).ToString(Globalization.CultureInfo.InvariantCulture), fila(3), fila(4)})
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Primer_cultivo_de_un_predio_sin_cultivos()
+        Correr(Sub()
+                   AbrirPredios("90002")
+                   F.Predios.DataGrid1.CurrentRowIndex = 0
+                   F.Predios.ButtonModulo.PerformClick()
+                   Assert.Empty(Cultivos())
+                   Pulsar(F.BaseCultivos, "Button1")
+                   Assert.Equal("Nuevo Cultivo", F.Pred_Culti.Text)
+                   F.Pred_Culti.CbxCultivo.SelectedIndex = 0
+                   F.Pred_Culti.TxbArea.Text = "1.2"
+                   F.Pred_Culti.MenuItem1.PerformClick()
+                   Assert.Equal({"MANGO"}, Cultivos())
+                   Assert.Equal("1", Leer("SELECT ITEM_PRED_MOS FROM DETALLE_PREDIO WHERE CODI_PRED_MOS = 'P0003'").Rows(0)(0).ToString)
+                   Assert.Empty(Mensajes)
                End Sub)
     End Sub
 

@@ -73,6 +73,8 @@ Public Class ProductoresTests
 
                    F.Productores.Button1.PerformClick()
                    editar.RadioButtonPj.Checked = True
+                   Assert.True(editar.TextBoxRuc.Visible)
+                   Assert.Equal({208, 140, 18}, {editar.TextBoxRsocial.Width, editar.TextBoxRuc.Width, editar.TextBoxRuc.Height})
                    editar.TextBoxRsocial.Text = "Frutos del Sur SAC"
                    editar.TextBoxRuc.Text = "20999888777"
                    editar.TextBoxAprl.Text = "Diaz"

@@ -68,6 +68,12 @@ Public Class RotTests
                    F.BuscTrampROT.MenuItem1.PerformClick()
                    Assert.Equal("Ya se ingresó ROT para esta trampa en la Semana", Mensajes.Single())
                    Assert.True(F.BuscTrampROT.Visible)
+                   Inspeccionar(0, "3")
+                   Assert.Equal({"Ok", "Ok", ""}, Columna(F.BuscTrampROT.DataGrid1, 1))
+                   F.BuscTrampROT.DataGrid1.CurrentRowIndex = 2
+                   F.BuscTrampROT.MenuItem1.PerformClick()
+                   Assert.Equal(-1, F.rot.CbxEstado.SelectedIndex)
+                   Assert.Equal("", F.rot.CbxEstado.Text)
                End Sub)
     End Sub
 

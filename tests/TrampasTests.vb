@@ -1,12 +1,12 @@
 ''' <summary>Instalación de Trampas: BuscarTrampas, Instalacion_Trampa and Tram_Ruta, from Login.</summary>
 Public Class TrampasTests
 
-    ''' <summary>Sede 001, zone RIMAC, sector CARAPONGO, subsector ALTO.</summary>
-    Private Shared Sub Elegir(Optional ByVal nuevos As Boolean = True)
+    ''' <summary>Sede 001, zone RIMAC, sector CARAPONGO, subsector ALTO (or BAJO, 1).</summary>
+    Friend Shared Sub Elegir(Optional ByVal nuevos As Boolean = True, Optional ByVal subsector As Integer = 0)
         Ingresar("Instalación de Trampas")
         F.BuscarTrampas.CbxZonaPro.SelectedIndex = 0
         F.BuscarTrampas.CbxSector.SelectedIndex = 0
-        F.BuscarTrampas.CbxSubSec.SelectedIndex = 0
+        F.BuscarTrampas.CbxSubSec.SelectedIndex = subsector
         F.BuscarTrampas.CheckBoxNuevo.Checked = nuevos
         F.BuscarTrampas.BtnBuscar.PerformClick()
     End Sub
