@@ -84,9 +84,10 @@ Module Consultas
         Return String.Join(" - ", partes.ToArray())
     End Function
 
-    ''' <summary>The grid's current row, -1 when its bound list is empty (Mono keeps row 0 current there).</summary>
+    ''' <summary>The grid's current row, -1 when it is not a row of the bound DataTable: on an empty list
+    ''' (Mono keeps row 0 current there) and on the empty row that Mono's grid draws under the list.</summary>
     Function FilaActual(ByVal grid As DataGrid) As Integer
-        If grid.DataSource IsNot Nothing AndAlso grid.BindingContext(grid.DataSource, grid.DataMember).Count = 0 Then Return -1
+        If grid.DataSource IsNot Nothing AndAlso grid.CurrentRowIndex >= CType(grid.DataSource, DataTable).Rows.Count Then Return -1
         Return grid.CurrentRowIndex
     End Function
 

@@ -1,4 +1,4 @@
-''' <summary>An empty list has no current row: each screen asks for one and the program goes on.</summary>
+''' <summary>An empty list, or the empty row under a list, is no row: each screen asks for one and the program goes on.</summary>
 Public Class ListasVaciasTests
 
     <Fact>
@@ -27,6 +27,21 @@ Public Class ListasVaciasTests
                    Assert.Equal({"Productor NO registrado...", "Seleccione un Productor", "Seleccione un Productor", "Seleccione un Productor", _
                                  "Seleccionar un Cultivo", "Seleccione un Cultivo", "No hay ROTs", "Seleccionar un ROT", "Seleccione una Ruta", _
                                  "No hay ROMs", "Seleccionar un ROM", "No hay Trampas Nuevas", "Seleccione una Trampa", "Seleccionar una Trampa"}, Mensajes)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub La_fila_vacia_bajo_una_lista_no_es_una_fila()
+        Correr(Sub()
+                   PrediosTests.AbrirPredios()
+                   F.Predios.DataGrid1.CurrentRowIndex = 2
+                   F.Predios.ButtonModulo.PerformClick()
+                   F.Predios.DataGrid1.CurrentRowIndex = 0
+                   F.Predios.ButtonModulo.PerformClick()
+                   F.BaseCultivos.DataGrid1.CurrentRowIndex = 2
+                   Pulsar(F.BaseCultivos, "Button2")
+                   Assert.Equal({"Seleccione un Predio", "Seleccionar un Cultivo"}, Mensajes)
+                   Assert.True(F.BaseCultivos.Visible)
                End Sub)
     End Sub
 End Class
