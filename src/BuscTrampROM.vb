@@ -83,7 +83,7 @@ Public Class BuscTrampROM
             command.Parameters.Add(New SqlCeParameter("@ruta", CStr(codigo)))
             ' This format must match CONVERT style 103 (dd/mm/yyyy). Only then are traps
             ' registered today left out of the list.
-            command.Parameters.Add(New SqlCeParameter("@fecha", Date.Now.ToString("dd/MM/yyyy")))
+            command.Parameters.Add(New SqlCeParameter("@fecha", Date.Now.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)))
 
             ' Clearing the tables first makes Tables(0) hold only this query's rows and not rows
             ' merged from the previous Fill.

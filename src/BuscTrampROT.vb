@@ -51,7 +51,7 @@ Public Class BuscTrampROT
             command.Parameters.Add(New SqlCeParameter("@codigo", code1))
             ' Style 103 renders the date as dd/MM/yyyy, so records registered today are left out
             ' by comparing text with today's date in the same format.
-            command.CommandText = "SELECT CODI_TRAM_TRA FROM REGISTRO_DE_TRAMPAS WHERE CODI_RUTA_RUT = @codigo AND convert(NVarchar, FECH_REGI_TRA, 103) <>  '" + DateTime.Now.ToString("dd/MM/yyyy") + "'"
+            command.CommandText = "SELECT CODI_TRAM_TRA FROM REGISTRO_DE_TRAMPAS WHERE CODI_RUTA_RUT = @codigo AND convert(NVarchar, FECH_REGI_TRA, 103) <>  '" + DateTime.Now.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture) + "'"
 
             ' The same DataSet is reused for each query, so its tables are cleared first and
             ' Tables(0) is always the latest result.

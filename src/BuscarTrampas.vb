@@ -47,9 +47,9 @@ Public Class BuscarTrampas
             command.Parameters.Clear()
             command.Parameters.AddWithValue("@sede", CbxSede.Text.Trim.Substring(CbxSede.Text.Trim.Length - 3, 3))
 
-            ' dtset is shared with cargar, enviarDatos and BtnBorrar_Click. Clearing its tables
-            ' makes Tables(0) the fresh result. Any combo change here replaces the trap rows those
-            ' methods index by grid row.
+            ' dtset is shared with cargar and BtnBorrar_Click. Clearing its tables makes Tables(0)
+            ' the fresh result. The trap of a grid row is read from tablaTrampas, which only cargar
+            ' fills, so a combo change here does not change it.
             dtset.Tables.Clear()
             adapter.Fill(dtset)
 
@@ -314,9 +314,9 @@ Public Class BuscarTrampas
     End Sub
 
     Public Sub enviarDatos()
-        ' Grid rows were added in the same order as dtset.Tables(0), so the grid row index selects
-        ' the raw code without separators.
-        trampaSel = (dtset.Tables(0).Rows(DataGrid1.CurrentRowIndex)(0)).ToString
+        ' The grid row index selects the row of tablaTrampas that the grid shows. Taking out the
+        ' " - " separators gives the raw code.
+        trampaSel = tablaTrampas.Rows(DataGrid1.CurrentRowIndex)(0).ToString.Replace(" - ", "")
         Instalacion_Trampa.codigo = trampaSel
     End Sub
 
@@ -372,14 +372,14 @@ Public Class BuscarTrampas
         ' REGISTRO_OFICIAL_MUESTREO.
         command.CommandText = "SELECT CODI_TRAM_TRA FROM REGISTRO_OFICIAL_TRAMPEO WHERE CODI_TRAM_TRA = @trampa"
         command.Parameters.Clear()
-        command.Parameters.AddWithValue("@trampa", (dtset.Tables(0).Rows(DataGrid1.CurrentRowIndex)(0)).ToString)
+        command.Parameters.AddWithValue("@trampa", tablaTrampas.Rows(DataGrid1.CurrentRowIndex)(0).ToString.Replace(" - ", ""))
 
         dtset2.Tables.Clear()
         adapter.Fill(dtset2)
 
         command.CommandText = "SELECT CODI_TRAM_TRA FROM REGISTRO_OFICIAL_MUESTREO WHERE CODI_TRAM_TRA = @trampa"
         command.Parameters.Clear()
-        command.Parameters.AddWithValue("@trampa", (dtset.Tables(0).Rows(DataGrid1.CurrentRowIndex)(0)).ToString)
+        command.Parameters.AddWithValue("@trampa", tablaTrampas.Rows(DataGrid1.CurrentRowIndex)(0).ToString.Replace(" - ", ""))
 
         dtset3.Tables.Clear()
         adapter.Fill(dtset3)
@@ -392,9 +392,9 @@ Public Class BuscarTrampas
 
                 command.CommandText = "DELETE FROM REGISTRO_DE_TRAMPAS WHERE CODI_TRAM_TRA = @trampa"
                 command.Parameters.Clear()
-                ' The code is read from dtset before it is cleared two lines below. Swapping these
+                ' The code is read from tablaTrampas before it is cleared below. Swapping these
                 ' steps would lose the selected row.
-                command.Parameters.AddWithValue("@trampa", (dtset.Tables(0).Rows(DataGrid1.CurrentRowIndex)(0)).ToString)
+                command.Parameters.AddWithValue("@trampa", tablaTrampas.Rows(DataGrid1.CurrentRowIndex)(0).ToString.Replace(" - ", ""))
 
                 dtset.Tables.Clear()
                 ' Fill runs the DELETE. It returns no result set, and cargar then reloads dtset

@@ -153,10 +153,9 @@ Public Class EditarProductor
 
                 If RadioButtonPn.Checked = True Then
                     ' The duplicate check runs before the field checks, so empty or short values
-                    ' reach this query. An empty DNI matches every row stored with an empty
-                    ' IDEN_PROD_MOS, and this form writes "" there for every juridical producer,
-                    ' so it is reported as already registered.
-                    command.CommandText = "SELECT CODI_PROD_MOS FROM PATRON_PRODUCTORES WHERE IDEN_PROD_MOS=@Iden"
+                    ' reach this query. This form writes "" in IDEN_PROD_MOS for every juridical
+                    ' producer, and an empty DNI is allowed, so only a DNI that is not empty counts.
+                    command.CommandText = "SELECT CODI_PROD_MOS FROM PATRON_PRODUCTORES WHERE IDEN_PROD_MOS=@Iden AND IDEN_PROD_MOS<>''"
                     command.Parameters.Clear()
                     command.Parameters.Add(New SqlCeParameter("@Iden", TextBoxDni.Text.Trim()))
                     ' Clearing the tables first makes Tables(0) hold only this query's result and
@@ -176,7 +175,7 @@ Public Class EditarProductor
                 If RadioButtonPn.Checked = True Then
                     ' The edited record is excluded by its own code, so keeping its current
                     ' DNI/RUC is not a duplicate.
-                    command.CommandText = "SELECT CODI_PROD_MOS FROM PATRON_PRODUCTORES WHERE IDEN_PROD_MOS=@Iden AND CODI_PROD_MOS<>@Codi"
+                    command.CommandText = "SELECT CODI_PROD_MOS FROM PATRON_PRODUCTORES WHERE IDEN_PROD_MOS=@Iden AND IDEN_PROD_MOS<>'' AND CODI_PROD_MOS<>@Codi"
                     command.Parameters.Clear()
                     command.Parameters.Add(New SqlCeParameter("@Iden", TextBoxDni.Text.Trim()))
                     command.Parameters.Add(New SqlCeParameter("@Codi", TextBoxCodigo.Text.Trim()))
@@ -537,11 +536,10 @@ Public Class EditarProductor
                         TextBoxNombres.Text & TextBoxDni.Text & TextBoxAprl.Text & _
                         TextBoxAmrl.Text & TextBoxNnrl.Text & TextBoxRsocial.Text & _
                         TextBoxRuc.Text & TextBoxDomicilio.Text & TextBoxTelefono.Text & _
-                        TextBoxCorreo.Text
+                        TextBoxCorreo.Text & TextBoxAsesor.Text & TextBoxFax.Text
     End Sub
     ''' <summary>
-    ''' Only the fields concatenated in controlCambios count as a change, so editing just Asesor or
-    ''' Fax leaves this False and the update is skipped without a prompt. The parts are joined with
+    ''' Only the fields concatenated in controlCambios count as a change. The parts are joined with
     ''' no separator, so "AB"+"C" compares equal to "A"+"BC".
     ''' </summary>
     Public Function cambio() As Boolean
@@ -549,7 +547,7 @@ Public Class EditarProductor
                         TextBoxNombres.Text & TextBoxDni.Text & TextBoxAprl.Text & _
                         TextBoxAmrl.Text & TextBoxNnrl.Text & TextBoxRsocial.Text & _
                         TextBoxRuc.Text & TextBoxDomicilio.Text & TextBoxTelefono.Text & _
-                        TextBoxCorreo.Text Then
+                        TextBoxCorreo.Text & TextBoxAsesor.Text & TextBoxFax.Text Then
             cambio = False
         Else
             cambio = True

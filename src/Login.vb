@@ -159,6 +159,8 @@ Public Class Login
             command.CommandText = "update ficha_registro_oficial_trampeo set EJECUTORA='0002'"
             command.ExecuteNonQuery()
             connection.Close()
+        Finally
+            connection.Close()
         End Try
 
     End Sub

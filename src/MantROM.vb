@@ -107,7 +107,7 @@ Public Class MantROM
                                   "WHERE convert(NVarchar, FECH_REGI_REG, 103) = @fecha " & _
                                   "ORDER BY CODI_TRAM_TRA, CORR_MUES_REG"
             command.Parameters.Clear()
-            command.Parameters.Add(New SqlCeParameter("@fecha", DateTime.Now.ToString("dd/MM/yyyy")))
+            command.Parameters.Add(New SqlCeParameter("@fecha", DateTime.Now.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)))
 
             ' The tables are dropped so Fill builds a fresh Tables(0) instead of merging into the
             ' old rows.
@@ -173,7 +173,7 @@ Public Class MantROM
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
 

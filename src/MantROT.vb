@@ -52,7 +52,7 @@ Public Class MantROT
             ' together or no rows match.
             command.CommandText = "SELECT CODI_RUTA_TRA, ANNO_REGI_REG, NUME_SEMA_REG, CODI_TRAM_TRA FROM REGISTRO_OFICIAL_TRAMPEO WHERE convert(NVarchar, FECH_REGI_REG, 103) =  @fecha ORDER BY CODI_RUTA_TRA"
             command.Parameters.Clear()
-            command.Parameters.AddWithValue("@fecha", Date.Now.ToString("dd/MM/yyyy"))
+            command.Parameters.AddWithValue("@fecha", Date.Now.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture))
 
             ' Cleared so the result always lands in Tables(0).
             dtset.Tables.Clear()

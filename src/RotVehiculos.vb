@@ -57,7 +57,7 @@ Public Class RotVehiculos
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString)
         End Try
 
     End Sub

@@ -82,6 +82,13 @@ Public Class ProductoresTests
                    editar.TextBoxNnrl.Text = "Pedro"
                    editar.MenuItem1.PerformClick()
                    Assert.Equal("J", Leer("SELECT TIPO_PROD_MOS FROM PATRON_PRODUCTORES WHERE CODI_PROD_MOS = '90004' AND RUC_PROD_MOS = '20999888777'", True).Rows(0)(0))
+
+                   F.Productores.Button1.PerformClick()
+                   editar.TextBoxApaterno.Text = "Vargas"
+                   editar.TextBoxNombres.Text = "Rosa"
+                   editar.TextBoxDomicilio.Text = "Av. Sol 1"
+                   editar.MenuItem1.PerformClick()
+                   Assert.Equal("", Leer("SELECT IDEN_PROD_MOS FROM PATRON_PRODUCTORES WHERE CODI_PROD_MOS = '90005'", True).Rows(0)(0))
                    Assert.Empty(Mensajes)
                End Sub)
     End Sub
@@ -140,6 +147,13 @@ Public Class ProductoresTests
                    editar.MenuItem1.PerformClick()
                    Assert.Equal("Desea guardar los cambios?", Mensajes.Single())
                    Assert.Equal("999111222", Leer("SELECT TELE_PROD_MOS FROM PATRON_PRODUCTORES WHERE CODI_PROD_MOS = '10001'", True).Rows(0)(0))
+
+                   Buscar(F.Productores.TextBoxCodigo, "10001")
+                   Seleccionar("10001")
+                   F.Productores.Button4.PerformClick()
+                   editar.TextBoxAsesor.Text = "ING. TORRES"
+                   editar.MenuItem1.PerformClick()
+                   Assert.Equal("ING. TORRES", Leer("SELECT CORR_ASESOR FROM PATRON_PRODUCTORES WHERE CODI_PROD_MOS = '10001'", True).Rows(0)(0))
 
                    Buscar(F.Productores.TextBoxCodigo, "10002")
                    Seleccionar("10002")

@@ -131,4 +131,16 @@ Public Class RotTests
                    Assert.Equal(1, Leer("SELECT COUNT(*) FROM REGISTRO_OFICIAL_TRAMPEO").Rows(0)(0))
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub La_lista_del_dia_no_depende_del_separador_de_fechas()
+        Correr(Sub()
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-CL")
+                   AbrirRuta()
+                   Inspeccionar(0, "5")
+                   F.BuscTrampROT.MenuItem2.PerformClick()
+                   F.BuscRutROT.MenuItem2.PerformClick()
+                   Assert.Equal({"00101010100101"}, F.MantROT.tablaRot.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString))
+               End Sub)
+    End Sub
 End Class

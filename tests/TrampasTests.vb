@@ -84,8 +84,10 @@ Public Class TrampasTests
     Public Sub Editar_trampa_cambia_solo_la_ruta()
         Correr(Sub()
                    Elegir()
+                   F.BuscarTrampas.CbxSector.SelectedIndex = 1
                    F.BuscarTrampas.DataGrid1.CurrentRowIndex = 0
                    F.BuscarTrampas.BtnEditar.PerformClick()
+                   Assert.Equal("001 - 01 - 01 - 01 - 003 - 01", F.Instalacion_Trampa.LblCodigo.Text)
                    Assert.Equal("Edit. Trampa", F.Instalacion_Trampa.Text)
                    Assert.Equal("001 - 01 - 01 - 001", F.Instalacion_Trampa.TxbRuta.Text)
                    Assert.StartsWith("JACKSON ", F.Instalacion_Trampa.CbxTipoTra.Text)
@@ -113,6 +115,7 @@ Public Class TrampasTests
                    Assert.Equal("La trampa no se puede borrar, tiene registro en ROM o ROT", Mensajes(1))
 
                    Mosca_F.Consultas.Ejecutar(F.Login.PDAConeccion, "DELETE FROM REGISTRO_OFICIAL_MUESTREO WHERE CODI_TRAM_TRA = '00101010100301'")
+                   F.BuscarTrampas.CbxSector.SelectedIndex = 1
                    F.BuscarTrampas.BtnBorrar.PerformClick()
                    Assert.Equal("La trampa fue borrada", Mensajes.Last())
                    Assert.Equal(0, Leer("SELECT COUNT(*) FROM REGISTRO_DE_TRAMPAS WHERE CODI_TRAM_TRA = '00101010100301'").Rows(0)(0))
