@@ -288,18 +288,18 @@ Public Class EditarProductor
                 Dim param11 As New SqlCeParameter("@Param11", SqlDbType.NVarChar)
                 oCommand.Parameters.Add(param11)
 
-                Dim param122 As New SqlCeParameter("@Param12", SqlDbType.NVarChar)
-                oCommand.Parameters.Add(param122)
+                Dim param12 As New SqlCeParameter("@Param12", SqlDbType.NVarChar)
+                oCommand.Parameters.Add(param12)
 
                 Dim param13 As New SqlCeParameter("@Param13", SqlDbType.NVarChar)
                 oCommand.Parameters.Add(param13)
 
-                Dim param141 As New SqlCeParameter("@Param14", SqlDbType.NChar)
-                oCommand.Parameters.Add(param141)
-                Dim param142 As New SqlCeParameter("@Param15", SqlDbType.NChar)
-                oCommand.Parameters.Add(param142)
-                Dim param143 As New SqlCeParameter("@Param16", SqlDbType.NChar)
-                oCommand.Parameters.Add(param143)
+                Dim param14 As New SqlCeParameter("@Param14", SqlDbType.NChar)
+                oCommand.Parameters.Add(param14)
+                Dim param15 As New SqlCeParameter("@Param15", SqlDbType.NChar)
+                oCommand.Parameters.Add(param15)
+                Dim param16 As New SqlCeParameter("@Param16", SqlDbType.NChar)
+                oCommand.Parameters.Add(param16)
 
                 Dim param17 As New SqlCeParameter("@Param17", SqlDbType.NChar)
                 oCommand.Parameters.Add(param17)
