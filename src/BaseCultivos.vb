@@ -100,7 +100,7 @@ Public Class BaseCultivos
         Predios.irCultivos()
     End Sub
 
-    Private Sub BaseProspeccion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BaseCultivos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -271,7 +271,7 @@ Public Class Productores
                 parametros.Add(New SqlCeParameter("@rrss", TextBoxRRSS.Text + "%"))
             End If
             If CheckBoxNuevos.Checked Then
-                ' PDA='1' marks producers created on this device. bPruductor deletes only those
+                ' PDA='1' marks producers created on this device. bProductor deletes only those
                 ' rows, and eProductor numbers new codes from them.
                 filtro_Nuevo = "  and PDA='1'  "
             End If
@@ -369,7 +369,7 @@ Public Class Productores
     ''' This deletes the producer at the grid's current row. It asks first and refuses when plots
     ''' exist.
     ''' </summary>
-    Sub bPruductor()
+    Sub bProductor()
         Try
             Dim SqlCeDataAdapter1 As New SqlCeDataAdapter
             Dim SqlCeCommand1 As SqlCeCommand
@@ -662,7 +662,7 @@ Public Class Productores
             Exit Sub
         End If
 
-        bPruductor()
+        bProductor()
     End Sub
 
     Private Sub Label3_ParentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label3.ParentChanged
@@ -695,11 +695,11 @@ Public Class Productores
     End Sub
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
-        bPruductor()
+        bProductor()
     End Sub
 
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
-        bPruductor()
+        bProductor()
     End Sub
 
     ''' <summary>
