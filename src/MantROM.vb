@@ -138,7 +138,7 @@ Public Class MantROM
                 ' Only the trap's highest correlative for that ruta, año and semana may be
                 ' deleted.
                 If validarCorrelativo() = False Then
-                    If MessageBox.Show("Se eliminará permanentemente el registro seleccionado...  " & Convert.ToChar(13) & Convert.ToChar(10) & "¿DESEA CONTINUAR?", "?", _
+                    If MessageBox.Show("Se eliminará permanentemente el registro seleccionado...  " & vbCrLf & "¿DESEA CONTINUAR?", "?", _
                                                                     MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.OK Then
 
                         connection.ConnectionString = coneccionPDA

@@ -384,7 +384,7 @@ Public Class Productores
             SqlCeDataAdapter1.Fill(DataSet11)
             ' The plot lookup runs before the prompt. Deletion goes ahead only when the producer
             ' has no plots in PREDIOS.
-            If MessageBox.Show("Se eliminará permanentemente el registro seleccionado...  " + Chr(13) + Chr(10) + "¿DESEA CONTINUAR?", "?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.OK Then
+            If MessageBox.Show("Se eliminará permanentemente el registro seleccionado...  " + vbCrLf + "¿DESEA CONTINUAR?", "?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.OK Then
                 If DataSet11.Tables(0).Rows.Count <= 0 Then
                     ' This reuses the command and its @codigo parameter from the plot lookup. AND
                     ' PDA=1 limits deletion to producers created on the device, so zero rows
