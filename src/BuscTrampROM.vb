@@ -80,7 +80,7 @@ Public Class BuscTrampROM
              " WHERE CODI_RUTA_RUT = @ruta" & _
              " AND convert(NVarchar, FECH_REGI_TRA, 103) <>  @fecha"
             command.Parameters.Clear()
-            command.Parameters.Add(New SqlCeParameter("@ruta", CStr(codigo)))
+            command.Parameters.Add(New SqlCeParameter("@ruta", codigo))
             ' This format must match CONVERT style 103 (dd/mm/yyyy). Only then are traps
             ' registered today left out of the list.
             command.Parameters.Add(New SqlCeParameter("@fecha", Date.Now.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)))
@@ -147,7 +147,7 @@ Public Class BuscTrampROM
             " WHERE CODI_RUTA_TRA = @ruta AND ANNO_REGI_REG = @anno AND NUME_SEMA_REG = @semana" & _
             " GROUP BY CODI_TRAM_TRA"
             command.Parameters.Clear()
-            command.Parameters.Add(New SqlCeParameter("@ruta", CStr(codigo)))
+            command.Parameters.Add(New SqlCeParameter("@ruta", codigo))
             command.Parameters.Add(New SqlCeParameter("@anno", Date.Now.Year.ToString))
             Dim paramSemana As New SqlCeParameter("@semana", SqlDbType.Int)
             ' semana is set only in calcularSemana on Load, so the count uses the week found when
@@ -157,7 +157,7 @@ Public Class BuscTrampROM
             dtset2.Tables.Clear()
             adapter.Fill(dtset2)
 
-            Dim w, a As Object
+            Dim w, a As Integer
 
             If dtset2.Tables(0).Rows.Count > 0 Then
 

@@ -44,7 +44,7 @@ Public Class BuscTrampROT
         DataGrid1.TableStyles("tablaTrampas").GridColumnStyles("ROT").Width = 40
         Try
             tablaTrampas.Clear()
-            connection.ConnectionString() = coneccionPDA
+            connection.ConnectionString = coneccionPDA
             command.Connection = connection
             adapter.SelectCommand = command
             command.Parameters.Clear()
@@ -67,7 +67,7 @@ Public Class BuscTrampROT
             Else
                 MessageBox.Show("No hay Trampas")
             End If
-            connection.ConnectionString() = coneccionPDA
+            connection.ConnectionString = coneccionPDA
             command.Connection = connection
             adapter.SelectCommand = command
 
@@ -78,7 +78,7 @@ Public Class BuscTrampROT
             adapter.Fill(dtset)
             ' An empty lookup result throws at Rows(0). The catch shows the exception, and the
             ' labels after it stay unset.
-            LblSede.Text() = dtset.Tables(0).Rows(0).Item(1)
+            LblSede.Text = dtset.Tables(0).Rows(0).Item(1)
 
             command.Parameters.Clear()
             command.Parameters.Add(New SqlCeParameter("@sede", code.Trim.Substring(0, 3)))
@@ -86,7 +86,7 @@ Public Class BuscTrampROT
             command.CommandText = "SELECT CODI_VALL_VAL, NOMB_VALL_VAL FROM VALLE WHERE CODI_SEDE_SED = @sede AND CODI_VALL_VAL= @valle"
             dtset.Tables.Clear()
             adapter.Fill(dtset)
-            LblZonaP.Text() = dtset.Tables(0).Rows(0).Item(0) + " - " + dtset.Tables(0).Rows(0).Item(1)
+            LblZonaP.Text = dtset.Tables(0).Rows(0).Item(0) + " - " + dtset.Tables(0).Rows(0).Item(1)
 
             command.Parameters.Clear()
             command.Parameters.Add(New SqlCeParameter("@sede", code.Trim.Substring(0, 3)))
@@ -95,10 +95,10 @@ Public Class BuscTrampROT
             command.CommandText = "SELECT CODI_SECT_SEC, NOMB_SECT_SEC FROM VALLE_SECTOR WHERE CODI_SEDE_SED = @sede AND CODI_VALL_VAL= @valle AND CODI_SECT_SEC= @sector"
             dtset.Tables.Clear()
             adapter.Fill(dtset)
-            LblSector.Text() = dtset.Tables(0).Rows(0).Item(0) + " - " + dtset.Tables(0).Rows(0).Item(1)
+            LblSector.Text = dtset.Tables(0).Rows(0).Item(0) + " - " + dtset.Tables(0).Rows(0).Item(1)
 
-            LblRuta.Text() = code
-            LblFecha.Text() = DateTime.Now.ToShortDateString
+            LblRuta.Text = code
+            LblFecha.Text = DateTime.Now.ToShortDateString
 
             command.Parameters.Clear()
             command.Parameters.Add(New SqlCeParameter("@codigo", code1))

@@ -151,11 +151,11 @@ Public Class MantROM
                                              "AND ANNO_REGI_REG = @anno " & _
                                              "AND NUME_SEMA_REG = @semana AND CODI_TRAM_TRA = @tram and CORR_MUES_REG = @cor"
                         command.Parameters.Clear()
-                        command.Parameters.Add(New SqlCeParameter("@ruta", rutSel.ToString))
+                        command.Parameters.Add(New SqlCeParameter("@ruta", rutSel))
                         command.Parameters.Add(New SqlCeParameter("@anno", AnoSel.Trim))
-                        command.Parameters.Add(New SqlCeParameter("@semana", semanaSel.ToString))
-                        command.Parameters.Add(New SqlCeParameter("@tram", tramSel.ToString))
-                        command.Parameters.Add(New SqlCeParameter("@cor", corSel.ToString))
+                        command.Parameters.Add(New SqlCeParameter("@semana", semanaSel))
+                        command.Parameters.Add(New SqlCeParameter("@tram", tramSel))
+                        command.Parameters.Add(New SqlCeParameter("@cor", corSel))
 
                         dtset.Tables.Clear()
                         adapter.Fill(dtset)
@@ -199,10 +199,10 @@ Public Class MantROM
                                     "AND ANNO_REGI_REG = @anno " & _
                                     "AND NUME_SEMA_REG = @semana AND CODI_TRAM_TRA = @tram"
             command.Parameters.Clear()
-            command.Parameters.Add(New SqlCeParameter("@ruta", rutSel.ToString))
+            command.Parameters.Add(New SqlCeParameter("@ruta", rutSel))
             command.Parameters.Add(New SqlCeParameter("@anno", AnoSel.Trim))
-            command.Parameters.Add(New SqlCeParameter("@semana", semanaSel.ToString))
-            command.Parameters.Add(New SqlCeParameter("@tram", tramSel.ToString))
+            command.Parameters.Add(New SqlCeParameter("@semana", semanaSel))
+            command.Parameters.Add(New SqlCeParameter("@tram", tramSel))
 
             ' A separate DataSet keeps dtset intact, because the grid and enviarDatos index into
             ' it.

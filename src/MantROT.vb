@@ -127,10 +127,10 @@ Public Class MantROT
                 ' route, year, week and trap together.
                 command.CommandText = "DELETE FROM REGISTRO_OFICIAL_TRAMPEO WHERE CODI_RUTA_TRA = @ruta AND ANNO_REGI_REG = @anno AND NUME_SEMA_REG = @semana AND CODI_TRAM_TRA = @trampa"
                 command.Parameters.Clear()
-                command.Parameters.AddWithValue("@ruta", rutSel.ToString)
+                command.Parameters.AddWithValue("@ruta", rutSel)
                 command.Parameters.AddWithValue("@anno", AnoSel.Trim)
                 command.Parameters.AddWithValue("@semana", semanaSel)
-                command.Parameters.AddWithValue("@trampa", tramSel.ToString)
+                command.Parameters.AddWithValue("@trampa", tramSel)
                 dtset.Tables.Clear()
                 adapter.Fill(dtset)
                 tablaRot.Clear()
