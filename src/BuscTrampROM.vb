@@ -1,9 +1,6 @@
 Imports System
 Imports System.Data
-Imports System.Data.Common
 Imports System.Data.SqlServerCe
-Imports System.Runtime.InteropServices
-Imports System.Data.SqlTypes
 
 
 Public Class BuscTrampROM

@@ -36,7 +36,6 @@ Public Class BuscarTrampas
     End Sub
 
     Private Sub CbxSede_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CbxSede.SelectedIndexChanged
-        Dim ex As Exception
         Try
 
             connection.ConnectionString = PDAConeccion
@@ -62,13 +61,12 @@ Public Class BuscarTrampas
                 CbxZonaPro.Items.Add(dtset.Tables(0).Rows(i)(1) + "                                               " + dtset.Tables(0).Rows(i)(0))
             Next
 
-        Catch ex
+        Catch ex As Exception
 
         End Try
     End Sub
 
     Private Sub CbxZonaPro_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CbxZonaPro.SelectedIndexChanged
-        Dim ex As Exception
         Try
 
             connection.ConnectionString = PDAConeccion
@@ -91,14 +89,13 @@ Public Class BuscarTrampas
                 CbxSector.Items.Add(dtset.Tables(0).Rows(i)(1) + "                                               " + dtset.Tables(0).Rows(i)(0))
             Next
 
-        Catch ex
+        Catch ex As Exception
 
         End Try
     End Sub
 
 
     Private Sub CbxSector_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CbxSector.SelectedIndexChanged
-        Dim ex As Exception
         Try
 
             connection.ConnectionString = PDAConeccion
@@ -120,7 +117,7 @@ Public Class BuscarTrampas
                 CbxSubSec.Items.Add(dtset.Tables(0).Rows(i)(1) + "                                               " + dtset.Tables(0).Rows(i)(0))
             Next
 
-        Catch ex
+        Catch ex As Exception
 
         End Try
     End Sub

@@ -1,5 +1,4 @@
 Imports System.Data.SqlServerCe
-Imports System.Drawing.SizeF
 
 ''' <summary>
 ''' This is the producer search screen. It opens the plot list, the edit and new producer form, and
@@ -419,9 +418,6 @@ Public Class Productores
             Dim SqlCeCommand1 As SqlCeCommand
             Dim SqlCeConnection1 As New SqlCeConnection
             Dim DataSet11 As New DataSet
-            Dim DataSet12 As New DataSet
-            Dim DataSet13 As New DataSet
-            Dim DataSet14 As New DataSet
             SqlCeCommand1 = New SqlCeCommand
 
             If modo = "E" Then
@@ -563,11 +559,6 @@ Public Class Productores
                 EditarProductor.eDep.Text = "F"
                 EditarProductor.ePro.Text = "F"
                 EditarProductor.eDis.Text = "F"
-                Try
-
-                Catch ex3 As Exception
-
-                End Try
                 EditarProductor.Show()
 
 

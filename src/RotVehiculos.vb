@@ -12,7 +12,6 @@ Public Class RotVehiculos
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
 
-        Dim Value As Integer
         ' CurrentRowIndex is -1 when no row is current, as with an empty list.
         If FilaActual(DataGrid1) = -1 Then
             MessageBox.Show("Selecciones un Vehiculo")
@@ -21,8 +20,7 @@ Public Class RotVehiculos
             Try
                 Vehiculos.LblNPlaca.Text = tablaVehiculos.Rows(DataGrid1.CurrentRowIndex).Item(1).ToString
                 ' Val reads only leading digits, so an ID without any becomes 0.
-                Value = Val(tablaVehiculos.Rows(DataGrid1.CurrentRowIndex).Item(0))
-                Vehiculos.ID_Vehiculo = Value
+                Vehiculos.ID_Vehiculo = Val(tablaVehiculos.Rows(DataGrid1.CurrentRowIndex).Item(0))
                 Vehiculos.EJECUTORA = tablaVehiculos.Rows(DataGrid1.CurrentRowIndex).Item(3).ToString
                 Vehiculos.Show()
                 Me.Hide()
