@@ -33,7 +33,7 @@ Public Class BuscTrampROT
         ' The route code shown on screen has " - " separators. Taking 3, 2, 2 and 3 characters at
         ' 0, 6, 11 and 16 drops them, so "AAA - BB - CC - DDD" becomes "AAABBCCDDD". The trimmed
         ' code needs at least 19 characters.
-        Dim code1 = code.Trim.Substring(0, 3) + code.Trim.Substring(6, 2) + code.Trim.Substring(11, 2) + code.Trim.Substring(16, 3)
+        Dim codigo = code.Trim.Substring(0, 3) + code.Trim.Substring(6, 2) + code.Trim.Substring(11, 2) + code.Trim.Substring(16, 3)
 
         Dim dgts As New DataGridTableStyle
         dgts.MappingName = "tablaTrampas"
@@ -48,7 +48,7 @@ Public Class BuscTrampROT
             command.Connection = connection
             adapter.SelectCommand = command
             command.Parameters.Clear()
-            command.Parameters.Add(New SqlCeParameter("@codigo", code1))
+            command.Parameters.Add(New SqlCeParameter("@codigo", codigo))
             ' Style 103 renders the date as dd/MM/yyyy, so records registered today are left out
             ' by comparing text with today's date in the same format.
             command.CommandText = "SELECT CODI_TRAM_TRA FROM REGISTRO_DE_TRAMPAS WHERE CODI_RUTA_RUT = @codigo AND convert(NVarchar, FECH_REGI_TRA, 103) <>  '" + DateTime.Now.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture) + "'"
@@ -101,7 +101,7 @@ Public Class BuscTrampROT
             LblFecha.Text = DateTime.Now.ToShortDateString
 
             command.Parameters.Clear()
-            command.Parameters.Add(New SqlCeParameter("@codigo", code1))
+            command.Parameters.Add(New SqlCeParameter("@codigo", codigo))
             command.CommandText = "SELECT CODI_TRAM_TRA FROM REGISTRO_OFICIAL_TRAMPEO WHERE CODI_RUTA_TRA = @codigo AND ANNO_REGI_REG = '" + DateTime.Now.Year.ToString + "' AND NUME_SEMA_REG = " + semana.ToString + ""
             dtset2.Tables.Clear()
             adapter.Fill(dtset2)
@@ -240,7 +240,7 @@ Public Class BuscTrampROT
 
     Public Sub enviarDatos()
         trampa = tablaTrampas.Rows(DataGrid1.CurrentRowIndex)(0).ToString()
-        ' LblRuta holds the route code set in cargar, so this gives the same value as code1 there.
+        ' LblRuta holds the route code set in cargar, so this gives the same value as codigo there.
         rutSel = LblRuta.Text.Trim.Substring(0, 3) + LblRuta.Text.Trim.Substring(6, 2) + LblRuta.Text.Trim.Substring(11, 2) + LblRuta.Text.Trim.Substring(16, 3)
 
         ' Reverses the display format built in cargar: the slices at 0, 6, 11, 16, 21 and 27 skip

@@ -14,7 +14,7 @@ Public Class Tram_Ruta
     Dim i As Integer
     Dim tablaRutas As New DataTable("tablaRutas", "tablaRutas")
     Public codigo As String
-    Dim codigo1 As String
+    Dim nuevaRuta As String
 
     Private Sub agregarParametros(ByVal niveles As Integer)
         command.Parameters.Clear()
@@ -26,12 +26,12 @@ Public Class Tram_Ruta
     Public Sub cargarDatos()
         Try
             'Como crear nuestros datagridstyle
-            Dim columna As New DataGridTableStyle()
+            Dim tableStyle As New DataGridTableStyle()
             'nombre de nuestra tabla 
-            columna.MappingName = "tablaRutas"
+            tableStyle.MappingName = "tablaRutas"
             DataGrid1.TableStyles.Clear()
             'agregamos el estilo a nuestro datagrid
-            DataGrid1.TableStyles.Add(columna)
+            DataGrid1.TableStyles.Add(tableStyle)
             ' Relies on the "Rutas" column that the Load handler adds to tablaRutas.
             DataGrid1.TableStyles.Item("tablaRutas").GridColumnStyles.Item("Rutas").Width = 208
 
@@ -127,17 +127,17 @@ Public Class Tram_Ruta
             ' With no routes in the sector, MAX returns NULL, which ToString turns into "", so
             ' numbering starts at 001.
             If dtset.Tables(0).Rows(0)(0).ToString = "" Then
-                codigo1 = codigo.Substring(0, 7) + "001"
+                nuevaRuta = codigo.Substring(0, 7) + "001"
             Else
                 ' The next number is padded back to 3 digits, e.g. a max of "009" gives 10, stored
                 ' as "010".
-                Dim ss As Integer = Val(dtset.Tables(0).Rows(0)(0).ToString) + 1
-                If ss.ToString.Length = 3 Then
-                    codigo1 = codigo.Substring(0, 7) + ss.ToString
-                ElseIf ss.ToString.Length = 2 Then
-                    codigo1 = codigo.Substring(0, 7) + "0" + ss.ToString
+                Dim siguiente As Integer = Val(dtset.Tables(0).Rows(0)(0).ToString) + 1
+                If siguiente.ToString.Length = 3 Then
+                    nuevaRuta = codigo.Substring(0, 7) + siguiente.ToString
+                ElseIf siguiente.ToString.Length = 2 Then
+                    nuevaRuta = codigo.Substring(0, 7) + "0" + siguiente.ToString
                 Else
-                    codigo1 = codigo.Substring(0, 7) + "00" + ss.ToString
+                    nuevaRuta = codigo.Substring(0, 7) + "00" + siguiente.ToString
                 End If
             End If
             Comando.Parameters.Clear()
@@ -159,7 +159,7 @@ Public Class Tram_Ruta
             Comando.Parameters.Add(Param7)
             conexion.Open()
             Comando.Prepare()
-            Comando.Parameters.Item("@Param1").Value = codigo1
+            Comando.Parameters.Item("@Param1").Value = nuevaRuta
             Comando.Parameters.Item("@Param2").Value = codigo.Substring(0, 3)
             Comando.Parameters.Item("@Param3").Value = codigo.Substring(3, 2)
             Comando.Parameters.Item("@Param4").Value = codigo.Substring(5, 2)
