@@ -158,7 +158,6 @@ Public Class Login
             command.ExecuteNonQuery()
             command.CommandText = "update ficha_registro_oficial_trampeo set EJECUTORA='0002'"
             command.ExecuteNonQuery()
-            connection.Close()
         Finally
             connection.Close()
         End Try
